@@ -86,6 +86,10 @@ Public Class Form1
         Return New Rectangle(New Point(CannonX, CannonY), CannonImages(0).Size)
     End Function
 
+    Private Function SaucerRect() As Rectangle
+        Return New Rectangle(New Point(SaucerX, SaucerY), SaucerImage.Size)
+    End Function
+
     Private Sub Play(sound As IO.Stream)
         My.Computer.Audio.Play(sound, AudioPlayMode.Background)
     End Sub
@@ -114,8 +118,9 @@ Public Class Form1
         Flashes.RemoveAll(Function(f) f.Until < Ticks)
         If HitTicks > 0 Then HitTicks -= 1
         If Ticks Mod StepTicks = 0 Then March()
+        If Not Playing Then Return
         If MissileOn Then MoveMissile()
-        If Playing Then MoveBombs()
+        MoveBombs()
         If Rnd.Next(40) = 0 Then
             Dim living = Invaders()
             If living.Count > 0 Then
@@ -138,7 +143,7 @@ Public Class Form1
     ''' One step of the formation: sideways, or down and about when an invader would pass a side.
     ''' </summary>
     Friend Sub March()
-        Dim rects = Invaders().Select(AddressOf InvaderRect)
+        Dim rects = Invaders().Select(AddressOf InvaderRect).ToList()
         Dim dx = If(MovingRight, 8, -8)
         If rects.Min(Function(r) r.Left) + dx < 0 OrElse rects.Max(Function(r) r.Right) + dx > ClientSize.Width Then
             FormY += 16
@@ -148,7 +153,7 @@ Public Class Form1
         End If
         Frame = 1 - Frame
         Play(My.Resources.March4)
-        If rects.Max(Function(r) r.Bottom) >= CannonY Then GameOver()
+        If Invaders().Max(Function(p) InvaderRect(p).Bottom) >= CannonY Then GameOver()
     End Sub
 
     Private Sub MoveMissile()
@@ -170,10 +175,10 @@ Public Class Form1
                 Return
             End If
         Next
-        If SaucerOn AndAlso New Rectangle(SaucerX, SaucerY, SaucerImage.Width, SaucerImage.Height).IntersectsWith(m) Then
+        If SaucerOn AndAlso SaucerRect().IntersectsWith(m) Then
             Dim k = Rnd.Next(3)
             Score += 100 * (k + 1)
-            Flashes.Add(New Flash With {.Image = Bonus(k), .At = New Point(SaucerX, SaucerY), .Until = Ticks + 30})
+            Flashes.Add(New Flash With {.Image = Bonus(k), .At = SaucerRect().Location, .Until = Ticks + 30})
             SaucerOn = False
             MissileOn = False
         End If
@@ -262,7 +267,7 @@ Public Class Form1
         For Each b In Bombs
             g.DrawImage(InvMissileImage, New Rectangle(b, InvMissileImage.Size))
         Next
-        If SaucerOn Then g.DrawImage(SaucerImage, New Rectangle(SaucerX, SaucerY, SaucerImage.Width, SaucerImage.Height))
+        If SaucerOn Then g.DrawImage(SaucerImage, SaucerRect())
         For Each f In Flashes
             g.DrawImage(f.Image, New Rectangle(f.At, f.Image.Size))
         Next
